@@ -36,7 +36,9 @@ Public Class Form1
         ' become underscores. The pattern follows the current culture, so file names differ
         ' between locales.
         Dim newStr As String = D9.Replace(":", "_")
-        On Error GoTo L0
+        ' Resume Next goes on past a failed download or drawing to L0, whose call shows a file
+        ' saved under the same name by OOGAMEN, and may fail in turn without leaving the timer.
+        On Error Resume Next
         ' Files are named prefix plus a timestamp to the second, so two downloads within the same
         ' second get the same name.
         FNAME1 = TextBox4.Text & "\" & DD1 & DD2 & DD3 & "\" & TextBox7.Text & newStr & ".jpg"
@@ -374,8 +376,8 @@ L0:
         System.IO.Directory.CreateDirectory(FNAME6)
         FNAME6 = TextBox4.Text + "\" + DD1 + DD2 + DD3
         System.IO.Directory.CreateDirectory(FNAME6)
-        ' Unlike the key handler, an unknown name falls back to the first camera, URL1.
-        If ComboBox1.Text = URL11 Then TextBox3.Text = URL1 Else TextBox3.Text = URL1
+        ' As in the key handler, an unknown name leaves the URL empty and brings the prompt.
+        If ComboBox1.Text = URL11 Then TextBox3.Text = URL1 Else TextBox3.Text = ""
         If ComboBox1.Text = URL12 Then TextBox3.Text = URL2
         If ComboBox1.Text = URL13 Then TextBox3.Text = URL3
         If ComboBox1.Text = URL14 Then TextBox3.Text = URL4
