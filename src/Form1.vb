@@ -120,15 +120,15 @@ L0:
 #End Region
 #Region "タイマーー"
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' Maximum is set before Value on every tick because a Value above Maximum throws. Val
-        ' turns a non-number into 0.
+        ' Maximum is set on every tick and Value is held to it, because a Value above Maximum
+        ' throws when a box is cleared or lowered below the count. Val turns a non-number into 0.
         ProgressBar2.Maximum = Val(TextBox1.Text)
         ProgressBar3.Maximum = Val(TextBox2.Text)
         ' Timer1 ticks every 1000 ms, so D4 and D5 count seconds. With 60 in TextBox1, the large
         ' picture is refreshed once a minute.
         D4 = D4 + 1
         TextBox5.Text = Val(TextBox1.Text) - D4
-        ProgressBar2.Value = D4
+        ProgressBar2.Value = Math.Min(D4, ProgressBar2.Maximum)
 
         If D4 >= Val(TextBox1.Text) Then
             OOGAMEN()
@@ -136,7 +136,7 @@ L0:
         End If
         D5 = D5 + 1
         TextBox6.Text = Val(TextBox2.Text) - D5
-        ProgressBar3.Value = D5
+        ProgressBar3.Value = Math.Min(D5, ProgressBar3.Maximum)
 
         If D5 >= Val(TextBox2.Text) Then
             D5 = 0
@@ -409,7 +409,8 @@ L0:
     Public Sub SAVE01()
         ' Reading the file again first keeps the intervals and the camera lists as stored. Only
         ' the folder, last camera, URL and prefix come from the screen. Opening for Output then
-        ' rewrites the whole file.
+        ' rewrites the whole file. A missing file or line leaves the value already held.
+        On Error Resume Next
         FileOpen(1, "KY_CAME.DAT", OpenMode.Input)
         TextBox1.Text = LineInput(1)
         TextBox2.Text = LineInput(1)
@@ -439,6 +440,7 @@ L0:
         URL35 = LineInput(1)
         URL36 = LineInput(1)
         FileClose(1)
+        On Error GoTo 0
         ' Lines must stay in the order Form1_Load reads them, including URL31-36 before the last
         ' four.
         FileOpen(1, "KY_CAME.DAT", OpenMode.Output)

@@ -9,6 +9,8 @@ Public Class Form3
         PictureBox1.Image = Image.FromFile(A01)
 Err1:
         Err.Clear()
+        ' Closes the data file when an error jumped past the FileClose above.
+        FileClose(2)
     End Sub
 
     Private Sub Form3_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize

@@ -128,6 +128,14 @@ Public Class JobTests
         Raise(f.Timer1, "OnTick")
         Raise(f.Timer1, "OnTick")
         Assert.NotSame(shown, f.PictureBox1.Image)
+
+        ' Intervals cleared or lowered below the count while running capture at the next tick.
+        f.TextBox1.Text = ""
+        f.TextBox2.Text = "1"
+        shown = f.PictureBox1.Image
+        Raise(f.Timer1, "OnTick")
+        Assert.NotSame(shown, f.PictureBox1.Image)
+        Assert.NotNull(f.PictureBox5.Image)
     End Sub
 
     <Fact>
@@ -229,6 +237,11 @@ Public Class JobTests
         f = New Form1()
         f.Show()
         Assert.Equal({"100", "SHOTS4", "CAM4", Camera & "/cam4.jpg", "P4_"}, {f.TextBox1.Text, f.TextBox4.Text, f.ComboBox1.Text, f.TextBox3.Text, f.TextBox7.Text})
+
+        ' A short file keeps what the start read for the lines it lacks.
+        File.WriteAllLines("KY_CAME.DAT", stored.Take(3))
+        f.終了EToolStripMenuItem.PerformClick()
+        Assert.Equal(stored, File.ReadAllLines("KY_CAME.DAT"))
     End Sub
 
     <Fact>
