@@ -326,7 +326,7 @@ L0:
     End Sub
 #End Region
 #Region "エンタキー"
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox5.KeyPress, TextBox5.KeyPress
+    Private Sub TextBox5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox5.KeyPress
         ' Enter moves focus along TextBox5, TextBox6, TextBox4, ComboBox1. Handled stops the key
         ' reaching the box.
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
@@ -334,7 +334,7 @@ L0:
             e.Handled = True
         End If
     End Sub
-    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox6.KeyPress
+    Private Sub TextBox6_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox6.KeyPress
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
             e.Handled = True
             TextBox4.Focus()
@@ -533,8 +533,8 @@ L0:
         Byouga()
     End Sub
 #End Region
-#Region "バージョン"
-    Private Sub バージョンToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ヘルプToolStripMenuItem.Click
+#Region "ヘルプ"
+    Private Sub ヘルプToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ヘルプToolStripMenuItem.Click
         Dim ctrlDesc As New Control()
         Help.ShowHelp(ctrlDesc, "ＫＹ監視ヘルプ.chm")
     End Sub
