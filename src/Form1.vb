@@ -29,26 +29,23 @@ Public Class Form1
         ' PictureBox3, 4 PictureBox2. It wraps to 0 at the end of the call, after slot 4 has been
         ' drawn.
         D1 = D1 + 1
-        Dim D8$, D9$
-        D8 = Now.ToString("F")
-        D9 = D8
         ' Colons can't appear in Windows file names, so the time separators of the "F" pattern
         ' become underscores. The pattern follows the current culture, so file names differ
         ' between locales.
-        Dim newStr As String = D9.Replace(":", "_")
+        Dim timeStamp As String = Now.ToString("F").Replace(":", "_")
         ' Resume Next goes on past a failed download or drawing to L0, whose call shows a file
         ' saved under the same name by OOGAMEN, and may fail in turn without leaving the timer.
         On Error Resume Next
         ' Files are named prefix plus a timestamp to the second, so two downloads within the same
         ' second get the same name.
-        FNAME1 = TextBox4.Text & "\" & DD1 & DD2 & DD3 & "\" & TextBox7.Text & newStr & ".jpg"
+        FNAME1 = TextBox4.Text & "\" & DD1 & DD2 & DD3 & "\" & TextBox7.Text & timeStamp & ".jpg"
         Dim objWCL As New System.Net.WebClient()
         objWCL.DownloadFile(TextBox3.Text, FNAME1)
 
-        kogamenbyouga(D1, newStr)
+        kogamenbyouga(D1, timeStamp)
 L0:
         If Err.Number > 0 Then
-            kogamenbyouga(D1, newStr)
+            kogamenbyouga(D1, timeStamp)
             Label5.ForeColor = ForeColor.Red
             ' Label5 is also slot 1's time label, so an error shows there and stays until slot 1
             ' is drawn again.
@@ -61,11 +58,11 @@ L0:
     ''' Shows the new file in the slot chosen by d1 and marks it as newest with a red label and a
     ''' single border. The other three go back to black and 3D. A d1 outside 1 to 4 changes nothing.
     ''' </summary>
-    Public Sub kogamenbyouga(ByVal d1, ByVal strReplace)
+    Public Sub kogamenbyouga(ByVal d1, ByVal timeStamp)
         If d1 = 1 Then
             PictureBox5.Image = Image.FromFile(FNAME1)
             Label5.Text = TimeString()
-            PIC5 = TextBox7.Text + strReplace
+            PIC5 = TextBox7.Text + timeStamp
             Label5.ForeColor = ForeColor.Red
             Label4.ForeColor = ForeColor.Black
             Label3.ForeColor = ForeColor.Black
@@ -78,7 +75,7 @@ L0:
         If d1 = 2 Then
             PictureBox4.Image = Image.FromFile(FNAME1)
             Label4.Text = TimeString()
-            PIC4 = TextBox7.Text + strReplace
+            PIC4 = TextBox7.Text + timeStamp
             Label4.ForeColor = ForeColor.Red
             Label5.ForeColor = ForeColor.Black
             Label3.ForeColor = ForeColor.Black
@@ -92,7 +89,7 @@ L0:
         If d1 = 3 Then
             PictureBox3.Image = Image.FromFile(FNAME1)
             Label3.Text = TimeString()
-            PIC3 = TextBox7.Text + strReplace
+            PIC3 = TextBox7.Text + timeStamp
             Label3.ForeColor = ForeColor.Red
             Label4.ForeColor = ForeColor.Black
             Label5.ForeColor = ForeColor.Black
@@ -105,7 +102,7 @@ L0:
         If d1 = 4 Then
             PictureBox2.Image = Image.FromFile(FNAME1)
             Label2.Text = TimeString()
-            PIC2 = TextBox7.Text + strReplace
+            PIC2 = TextBox7.Text + timeStamp
             Label2.ForeColor = ForeColor.Red
             Label4.ForeColor = ForeColor.Black
             Label3.ForeColor = ForeColor.Black
@@ -156,11 +153,8 @@ L0:
 #Region "画面書く"
     Private Sub OOGAMEN()
         OD1 = OD1 + 1
-        Dim D8$, D9$
         On Error GoTo L0
-        D8 = Now.ToString("F")
-        D9 = D8
-        Dim newStr As String = D9.Replace(":", "_")
+        Dim timeStamp As String = Now.ToString("F").Replace(":", "_")
         Label6.ForeColor = ForeColor.Blue
         FNAME6 = TextBox4.Text + "\" + DD1 + DD2 + DD3
         ' CreateDirectory does nothing when the folder exists, so calling it on each capture
@@ -168,8 +162,8 @@ L0:
         System.IO.Directory.CreateDirectory(FNAME6)
         FNAME6 = TextBox4.Text + "\" + DD1 + DD2 + DD3
         System.IO.Directory.CreateDirectory(FNAME6)
-        Label6.Text = newStr
-        FNAME2 = TextBox4.Text & "\" & DD1 & DD2 & DD3 & "\" & TextBox7.Text & newStr & ".jpg"
+        Label6.Text = timeStamp
+        FNAME2 = TextBox4.Text & "\" & DD1 & DD2 & DD3 & "\" & TextBox7.Text & timeStamp & ".jpg"
         Dim objWCL As New System.Net.WebClient()
         objWCL.DownloadFile(TextBox3.Text, FNAME2)
         ' Image.FromFile keeps the file open while the image is shown, so it can't be deleted or
@@ -383,13 +377,10 @@ L0:
         If ComboBox1.Text = URL14 Then TextBox3.Text = URL4
         If ComboBox1.Text = URL15 Then TextBox3.Text = URL5
         If ComboBox1.Text = URL16 Then TextBox3.Text = URL6
-        Dim D8$, D9$
-        D8 = D.ToString("F")
-        D9 = D8
-        Dim newStr As String = D9.Replace(":", "_")
-        FNAME2 = TextBox4.Text & "\" & DD1 & DD2 & DD3 & "\" & TextBox7.Text & newStr & ".jpg"
+        Dim timeStamp As String = D.ToString("F").Replace(":", "_")
+        FNAME2 = TextBox4.Text & "\" & DD1 & DD2 & DD3 & "\" & TextBox7.Text & timeStamp & ".jpg"
         Label6.ForeColor = ForeColor.Blue
-        Label6.Text = newStr
+        Label6.Text = timeStamp
         Dim objWCL As New System.Net.WebClient()
         objWCL.DownloadFile(TextBox3.Text, FNAME2)
         PictureBox1.Image = Image.FromFile(FNAME2)
