@@ -141,9 +141,9 @@ L0:
             Label6.Focus()
         End If
         D6 = D6 + 1
-        ' 21600 ticks at one per second is 6 hours (6 × 3600), matching ProgressBar1.Maximum and
+        ' ProgressBar1.Maximum is 21600, so at one tick per second D6 wraps after 6 hours, matching
         ' the 3h and 6h marks on Label9.
-        If D6 > 21600 Then
+        If D6 > ProgressBar1.Maximum Then
             D6 = 0
         End If
         ProgressBar1.Value = D6
