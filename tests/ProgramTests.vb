@@ -1,6 +1,6 @@
-' The jobs of the program, each through Form1 as My.Application starts it, with a KY_CAME.DAT of
+' Each use of the program, through Form1 as My.Application starts it, with a KY_CAME.DAT of
 ' the test's own in a new current folder and the camera stand-in of stubs/ on this machine.
-Public Class JobTests
+Public Class ProgramTests
     Implements IDisposable
 
     Private Shared ReadOnly Camera As String = StartCamera()
